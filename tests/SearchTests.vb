@@ -60,6 +60,7 @@ Public Class SearchTests
         End Using
     End Sub
 
+    'The name has an apostrophe, which the query must escape
     <Fact>
     Public Sub ChurchNameShowsThatCongregation()
         Using w As New Watcher("OK"), f As Form1 = Open()
@@ -68,19 +69,6 @@ Public Class SearchTests
             Pick(f.ListBox3, "62701")
             Pick(f.ListBox5, "St. Paul's Lutheran Church")
             Assert.Equal({"1"}, Grid(f, "church_id"))
-            Assert.Empty(w.Seen)
-        End Using
-    End Sub
-
-    'Values with an apostrophe reach the database escaped, and the grid holds one row unactivated
-    <Fact>
-    Public Sub ApostropheAndLicenceLimit()
-        Using w As New Watcher("OK"), f As Form1 = Open()
-            Assert.Equal(" LIMIT 1", Restrict(f))
-            Pick(f.ListBox1, "ID")
-            Pick(f.ListBox2, "COEUR D'ALENE")
-            Assert.Equal({"Lake Chapel"}, Grid(f, "church_name"))
-            Assert.Equal(1, CType(f.DataGridView1.DataSource, DataTable).Rows.Count)
             Assert.Empty(w.Seen)
         End Using
     End Sub

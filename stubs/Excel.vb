@@ -2,9 +2,7 @@
 ' run here and no registry serves its interop assembly, so this holds only the members that
 ' Form1.send_to_excel calls. A sheet is saved as plain text: a line a row, its cells
 ' tab-separated, so that an export can be read back.
-Imports System.Collections.Generic
 Imports System.IO
-Imports System.Linq
 
 Namespace Microsoft.Office.Interop.Excel
 

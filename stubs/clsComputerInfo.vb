@@ -3,7 +3,6 @@
 ' are read from Linux instead: the processor's signature from /proc/cpuinfo, and the
 ' installation's machine id in place of the disk serial.
 Imports System.IO
-Imports System.Linq
 
 Public Class clsComputerInfo
 

@@ -22,6 +22,14 @@ Friend Module Chapel
         Return f
     End Function
 
+    'Form1 with ILLINOIS and SPRINGFIELD picked
+    Public Function Springfield() As Form1
+        Dim f As Form1 = Open()
+        Pick(f.ListBox1, "IL")
+        Pick(f.ListBox2, "SPRINGFIELD")
+        Return f
+    End Function
+
     'Raise a control's Click event, as a mouse click does
     Public Sub Click(ByVal c As Control)
         GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
@@ -74,8 +82,8 @@ Friend Module Chapel
 
 End Module
 
-'Answers the modal windows that a job opens: each tick it keeps what every window other than
-'Form1 says, and hands the window to the test's act
+'Answers the modal windows that a job opens: each tick it keeps what the topmost window other
+'than Form1 says, and hands that window to the test's act
 Friend Class Watcher
     Implements IDisposable
 

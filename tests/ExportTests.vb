@@ -10,13 +10,6 @@ Public Class ExportTests
         IO.File.Delete(file)
     End Sub
 
-    Private Function Springfield() As Form1
-        Dim f As Form1 = Open()
-        Pick(f.ListBox1, "IL")
-        Pick(f.ListBox2, "SPRINGFIELD")
-        Return f
-    End Function
-
     <Fact>
     Public Sub ExcelWritesHeadersAndRows()
         Using w As New Watcher("OK"), f As Form1 = Springfield()

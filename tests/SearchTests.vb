@@ -25,9 +25,7 @@ Public Class SearchTests
 
     <Fact>
     Public Sub CityFillsGridZipCodesAndAreaCodes()
-        Using w As New Watcher("OK"), f As Form1 = Open()
-            Pick(f.ListBox1, "IL")
-            Pick(f.ListBox2, "SPRINGFIELD")
+        Using w As New Watcher("OK"), f As Form1 = Springfield()
             ' Springfield has three congregations; the licence limit shows the first by name.
             Assert.Equal({"Cornerstone Chapel"}, Grid(f, "church_name"))
             Assert.Equal({"62701", "62704"}, Items(f.ListBox3))
@@ -38,9 +36,7 @@ Public Class SearchTests
 
     <Fact>
     Public Sub ZipCodeFillsGridAndChurchNames()
-        Using w As New Watcher("OK"), f As Form1 = Open()
-            Pick(f.ListBox1, "IL")
-            Pick(f.ListBox2, "SPRINGFIELD")
+        Using w As New Watcher("OK"), f As Form1 = Springfield()
             Pick(f.ListBox3, "62704")
             Assert.Equal({"Cornerstone Chapel"}, Grid(f, "church_name"))
             Assert.Equal({"Cornerstone Chapel"}, Items(f.ListBox5))
@@ -50,9 +46,7 @@ Public Class SearchTests
 
     <Fact>
     Public Sub AreaCodeFillsGridAndChurchNames()
-        Using w As New Watcher("OK"), f As Form1 = Open()
-            Pick(f.ListBox1, "IL")
-            Pick(f.ListBox2, "SPRINGFIELD")
+        Using w As New Watcher("OK"), f As Form1 = Springfield()
             Pick(f.ListBox4, "217")
             Assert.Equal({"Grace Baptist Church"}, Grid(f, "church_name"))
             Assert.Equal({"Grace Baptist Church"}, Items(f.ListBox5))
@@ -63,9 +57,7 @@ Public Class SearchTests
     'The name has an apostrophe, which the query must escape
     <Fact>
     Public Sub ChurchNameShowsThatCongregation()
-        Using w As New Watcher("OK"), f As Form1 = Open()
-            Pick(f.ListBox1, "IL")
-            Pick(f.ListBox2, "SPRINGFIELD")
+        Using w As New Watcher("OK"), f As Form1 = Springfield()
             Pick(f.ListBox3, "62701")
             Pick(f.ListBox5, "St. Paul's Lutheran Church")
             Assert.Equal({"1"}, Grid(f, "church_id"))

@@ -97,7 +97,7 @@ Public Class Form1
         Dim dt_names As New DataTable
         Try
             '1. Get the data from the database query
-            dt_names = dbase.retriveDataToDataGrid("select `church_name`  from `clist` where `church_state`='" + sql_escape(s) + "' AND `church_city`='" + sql_escape(c) + "' AND `church_zip`='" + sql_escape(z) + "' ORDER BY `church_name`" + restrict)
+            dt_names = dbase.retriveDataToDataGrid("select `church_name`  from `clist` where `church_state`='" + sql_escape(s) + "' AND `church_city`='" + sql_escape(c) + "' AND SUBSTRING(`church_zip`,1,5)='" + sql_escape(z) + "' ORDER BY `church_name`" + restrict)
             With ListBox5
                 .DisplayMember = "church_name"
                 .ValueMember = "church_name"
@@ -211,7 +211,7 @@ Public Class Form1
     Private Sub ListBox3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListBox3.Click
         Try
             If ListBox1.SelectedIndex >= 0 AndAlso ListBox2.SelectedIndex >= 0 AndAlso ListBox3.SelectedIndex >= 0 Then
-                Call fill_grid_data("select * from `clist` where `church_state`='" + sql_escape(ListBox1.SelectedValue.ToString) + "' and `church_city`='" + sql_escape(ListBox2.SelectedValue.ToString) + "' and `church_zip`='" + sql_escape(ListBox3.SelectedValue.ToString) + "' order by `church_name` " + restrict)
+                Call fill_grid_data("select * from `clist` where `church_state`='" + sql_escape(ListBox1.SelectedValue.ToString) + "' and `church_city`='" + sql_escape(ListBox2.SelectedValue.ToString) + "' and SUBSTRING(`church_zip`,1,5)='" + sql_escape(ListBox3.SelectedValue.ToString) + "' order by `church_name` " + restrict)
                 Call fillin_churchnames(ListBox1.SelectedValue.ToString, ListBox2.SelectedValue.ToString, ListBox3.SelectedValue.ToString)
             End If
         Catch ex As Exception
@@ -238,7 +238,7 @@ Public Class Form1
             ' Both conditions can be true when a zip and an area code are both selected. In that
             ' case the area code query runs second and its rows replace these in the grid.
             If ListBox5.SelectedIndex >= 0 AndAlso ListBox3.SelectedIndex >= 0 Then
-                Call fill_grid_data("select *  from `clist` where `church_name`='" + sql_escape(ListBox5.SelectedValue.ToString) + "' and `church_zip`='" + sql_escape(ListBox3.SelectedValue.ToString) + "'" + restrict)
+                Call fill_grid_data("select *  from `clist` where `church_name`='" + sql_escape(ListBox5.SelectedValue.ToString) + "' and SUBSTRING(`church_zip`,1,5)='" + sql_escape(ListBox3.SelectedValue.ToString) + "'" + restrict)
             End If
             If ListBox5.SelectedIndex >= 0 AndAlso ListBox4.SelectedIndex >= 0 Then
                 Call fill_grid_data("select *  from `clist` where `church_name`='" + sql_escape(ListBox5.SelectedValue.ToString) + "' and SUBSTRING(`church_phone1`,1,3)='" + sql_escape(ListBox4.SelectedValue.ToString) + "'" + restrict)
@@ -466,8 +466,11 @@ Public Class Form1
             For row_num = 0 To DataGridView1.RowCount - 1
                 For col_num = 0 To DataGridView1.Columns.Count - 1
                     ' Every value is followed by a comma, so each line ends with one. For example,
-                    ' values A and B give "A,B,". Values are written as they are, with no quoting.
-                    row_text &= DataGridView1.Rows(row_num).Cells(col_num).Value & ","
+                    ' values A and B give "A,B,". A value with a comma, a quote or a line break is
+                    ' quoted, and its quotes doubled, so it stays one field.
+                    Dim cell_text As String = DataGridView1.Rows(row_num).Cells(col_num).Value & ""
+                    If cell_text.IndexOfAny(("," & ControlChars.Quote & vbCrLf).ToCharArray) >= 0 Then cell_text = ControlChars.Quote & cell_text.Replace(ControlChars.Quote, ControlChars.Quote & ControlChars.Quote) & ControlChars.Quote
+                    row_text &= cell_text & ","
                 Next
                 PrintLine(1, row_text)
                 row_text = ""
@@ -476,6 +479,8 @@ Public Class Form1
             MessageBox.Show("Data transfer completed successfully.", "Data Transfer", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Call run_program(fn)
         Catch ex As Exception
+            FileClose(1)
+            MessageBox.Show("Error 123: An error occured while a data was being transfered. Please try again.", "Error 123", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End Try
     End Sub

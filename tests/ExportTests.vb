@@ -25,7 +25,8 @@ Public Class ExportTests
     Public Sub TextWritesEachValueWithAComma()
         Using w As New Watcher("OK"), f As Form1 = Springfield()
             Run(f, "send_to_Text", file)
-            Assert.Equal("3,Cornerstone Chapel,Nondenominational,300 Elm St,Springfield,IL,62704,,3125550103,,,", IO.File.ReadAllLines(file)(0))
+            ' The address holds a comma, so it is quoted
+            Assert.Equal("3,Cornerstone Chapel,Nondenominational,""300 Elm St, Suite 2"",Springfield,IL,62704,,3125550103,,,", IO.File.ReadAllLines(file)(0))
         End Using
     End Sub
 

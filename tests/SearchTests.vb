@@ -40,6 +40,10 @@ Public Class SearchTests
             Pick(f.ListBox3, "62704")
             Assert.Equal({"Cornerstone Chapel"}, Grid(f, "church_name"))
             Assert.Equal({"Cornerstone Chapel"}, Items(f.ListBox5))
+            ' St. Paul's zip is stored as ZIP+4; the list shows its first five characters
+            Pick(f.ListBox3, "62701")
+            Assert.Equal({"St. Paul's Lutheran Church"}, Grid(f, "church_name"))
+            Assert.Equal({"St. Paul's Lutheran Church"}, Items(f.ListBox5))
             Assert.Empty(w.Seen)
         End Using
     End Sub

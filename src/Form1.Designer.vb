@@ -52,8 +52,8 @@ Partial Class Form1
         Me.Button1 = New System.Windows.Forms.Button
         Me.HelpToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.AboutCHAPELToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ContactUsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.ExitToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
-        Me.ExitToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
         Me.TableLayoutPanel1.SuspendLayout()
         Me.TableLayoutPanel2.SuspendLayout()
         Me.GroupBox1.SuspendLayout()
@@ -281,7 +281,7 @@ Partial Class Form1
         '
         'FileToolStripMenuItem
         '
-        Me.FileToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.HelpToolStripMenuItem, Me.ToolStripSeparator1, Me.AboutCHAPELToolStripMenuItem, Me.ExitToolStripMenuItem, Me.ToolStripSeparator2, Me.ExitToolStripMenuItem1})
+        Me.FileToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.HelpToolStripMenuItem, Me.ToolStripSeparator1, Me.AboutCHAPELToolStripMenuItem, Me.ContactUsToolStripMenuItem, Me.ToolStripSeparator2, Me.ExitToolStripMenuItem})
         Me.FileToolStripMenuItem.Name = "FileToolStripMenuItem"
         Me.FileToolStripMenuItem.Size = New System.Drawing.Size(37, 20)
         Me.FileToolStripMenuItem.Text = "File"
@@ -380,19 +380,19 @@ Partial Class Form1
         Me.AboutCHAPELToolStripMenuItem.Size = New System.Drawing.Size(154, 22)
         Me.AboutCHAPELToolStripMenuItem.Text = "About CHAPEL"
         '
+        'ContactUsToolStripMenuItem
+        '
+        Me.ContactUsToolStripMenuItem.Image = Global.sanctuary.My.Resources.Resources.contact_us
+        Me.ContactUsToolStripMenuItem.Name = "ContactUsToolStripMenuItem"
+        Me.ContactUsToolStripMenuItem.Size = New System.Drawing.Size(154, 22)
+        Me.ContactUsToolStripMenuItem.Text = "&Contact Us"
+        '
         'ExitToolStripMenuItem
         '
-        Me.ExitToolStripMenuItem.Image = Global.sanctuary.My.Resources.Resources.contact_us
+        Me.ExitToolStripMenuItem.Image = Global.sanctuary.My.Resources.Resources.exit_chapel
         Me.ExitToolStripMenuItem.Name = "ExitToolStripMenuItem"
         Me.ExitToolStripMenuItem.Size = New System.Drawing.Size(154, 22)
-        Me.ExitToolStripMenuItem.Text = "&Contact Us"
-        '
-        'ExitToolStripMenuItem1
-        '
-        Me.ExitToolStripMenuItem1.Image = Global.sanctuary.My.Resources.Resources.exit_chapel
-        Me.ExitToolStripMenuItem1.Name = "ExitToolStripMenuItem1"
-        Me.ExitToolStripMenuItem1.Size = New System.Drawing.Size(154, 22)
-        Me.ExitToolStripMenuItem1.Text = "E&xit"
+        Me.ExitToolStripMenuItem.Text = "E&xit"
         '
         'Form1
         '
@@ -444,8 +444,8 @@ Partial Class Form1
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
     Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents HelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContactUsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ExitToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents AboutCHAPELToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator

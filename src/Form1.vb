@@ -595,11 +595,11 @@ Public Class Form1
         End If
     End Sub
 
-    Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
+    Private Sub ContactUsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ContactUsToolStripMenuItem.Click
         MessageBox.Show("Norbetor, LLC." + vbCrLf + vbCrLf + "Phone:(555)010-0100" + vbCrLf + "Email: info@norbetorllc.example", "Contact Us", MessageBoxButtons.OK, MessageBoxIcon.Information)
     End Sub
 
-    Private Sub ExitToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem1.Click
+    Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
         ' Closing goes through Form1_FormClosing, which can cancel it.
         Me.Close()
 

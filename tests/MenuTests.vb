@@ -45,7 +45,7 @@ Public Class MenuTests
     <Fact>
     Public Sub ContactUsShowsTheMessage()
         Using w As New Watcher("OK"), f As Form1 = Open()
-            f.ExitToolStripMenuItem.PerformClick()
+            f.ContactUsToolStripMenuItem.PerformClick()
             Assert.Contains("Contact Us|Norbetor, LLC." & vbCrLf & vbCrLf & "Phone:(555)010-0100" & vbCrLf & "Email: info@norbetorllc.example", w.Seen)
         End Using
     End Sub
@@ -55,12 +55,12 @@ Public Class MenuTests
     Public Sub ExitAsksFirst()
         Using f As Form1 = Open()
             Using w As New Watcher("No")
-                f.ExitToolStripMenuItem1.PerformClick()
+                f.ExitToolStripMenuItem.PerformClick()
                 Assert.Contains("Exit|Are you sure you want to exit?", w.Seen)
             End Using
             Assert.True(f.Visible)
             Using w As New Watcher("Yes")
-                f.ExitToolStripMenuItem1.PerformClick()
+                f.ExitToolStripMenuItem.PerformClick()
             End Using
             Assert.True(f.IsDisposed)
         End Using

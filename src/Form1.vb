@@ -356,7 +356,7 @@ Public Class Form1
         End If
 
         Dim ds As New DataSet
-        Dim refreshed_row As DataRow
+        Dim new_row As DataRow
         ds.Tables.Add()
         For i As Integer = 0 To DataGridView1.ColumnCount - 1
             ' Columns are named by grid header text, so two identical headers would make
@@ -364,17 +364,17 @@ Public Class Form1
             ds.Tables(0).Columns.Add(Me.DataGridView1.Columns(i).HeaderText)
         Next
         For j As Integer = 0 To DataGridView1.RowCount - 1
-            refreshed_row = ds.Tables(0).NewRow
+            new_row = ds.Tables(0).NewRow
             For k As Integer = 0 To DataGridView1.Columns.Count - 1
-                refreshed_row(k) = DataGridView1.Rows(j).Cells(k).Value
+                new_row(k) = DataGridView1.Rows(j).Cells(k).Value
             Next
-            ds.Tables(0).Rows.Add(refreshed_row)
+            ds.Tables(0).Rows.Add(new_row)
         Next
 
 
         'Open Excel
-        Dim xlWorkBook As Excel.ApplicationClass
-        xlWorkBook = New Excel.ApplicationClass
+        Dim xlApp As Excel.ApplicationClass
+        xlApp = New Excel.ApplicationClass
         Dim wb As Excel.Workbook
         Dim ws As Excel.Worksheet
         Dim dc As DataColumn
@@ -382,7 +382,7 @@ Public Class Form1
         Dim colIndex As Integer
         Dim RowIndex As Integer
 
-        wb = xlWorkBook.Workbooks.Add
+        wb = xlApp.Workbooks.Add
         ws = wb.ActiveSheet
         With ds.Tables(0)
 
@@ -394,7 +394,7 @@ Public Class Form1
                 colIndex = colIndex + 1
                 ' Excel cells are 1-based. Row 1 holds the headers, so data row 1 is written to
                 ' sheet row 2.
-                xlWorkBook.Cells(1, colIndex) = dc.ColumnName
+                xlApp.Cells(1, colIndex) = dc.ColumnName
             Next
 
             ' loop thru each value in the dataset 
@@ -404,37 +404,30 @@ Public Class Form1
                 For Each dc In .Columns
                     colIndex = colIndex + 1
                     ' fill a cell in the spreadsheet with a value from the dataset 
-                    xlWorkBook.Cells(RowIndex + 1, colIndex) = dr(dc.ColumnName)
+                    xlApp.Cells(RowIndex + 1, colIndex) = dr(dc.ColumnName)
                 Next
 
             Next
             ws.Columns.AutoFit()
 
-            Dim Location As String = saved_filename
-
-            Dim SaveSuccess As Boolean = False
-
             ' Attempt to open the file for writing, to see if location is free
             Try
-                Dim FS As FileStream
                 ' OpenWrite creates the file if it is absent. The next step deletes it either way.
-                FS = File.OpenWrite(Location)
-                FS.Close()
+                File.OpenWrite(saved_filename).Close()
             Catch ex As Exception
-                SaveSuccess = False
             End Try
 
             ' if file already exists then delete it
-            If File.Exists(Location) Then File.Delete(Location)
+            If File.Exists(saved_filename) Then File.Delete(saved_filename)
 
             ' save the file
-            wb.SaveAs(Location)
+            wb.SaveAs(saved_filename)
             MessageBox.Show("Data transfer completed successfully.", "Data Transfer", MessageBoxButtons.OK, MessageBoxIcon.Information)
             ' Reopens the saved file so the visible Excel window shows the file on disk rather
             ' than the unsaved workbook.
-            xlWorkBook.Workbooks.Open(Location)
+            xlApp.Workbooks.Open(saved_filename)
             ' show Excel to the user
-            xlWorkBook.Visible = True
+            xlApp.Visible = True
         End With
     End Sub
 

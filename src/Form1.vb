@@ -481,8 +481,6 @@ Public Class Form1
     'Run program
     Private Sub run_program(ByVal what_to_run As String)
 
-        Dim myProcess As New Process
-
         Try
 
             ' Opens the file with the program associated with its extension. A Win32Exception is

@@ -287,7 +287,7 @@ Public Class Form1
     End Sub
 
     'Get the filename and location
-    Private Sub get_name(ByVal fname As String)
+    Private Sub get_name_excel(ByVal fname As String)
         Try
             Dim svDialog As New SaveFileDialog
             svDialog.OverwritePrompt = True
@@ -436,7 +436,7 @@ Public Class Form1
         ' A city must be selected. Its name becomes the suggested file name. The other export
         ' buttons follow the same rule.
         If ListBox2.SelectedIndex >= 0 Then
-            get_name(ListBox2.SelectedValue.ToString)
+            get_name_excel(ListBox2.SelectedValue.ToString)
         End If
     End Sub
 

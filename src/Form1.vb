@@ -24,7 +24,7 @@ Public Class Form1
     Private Sub fillin_states()
         Dim dt_states As New DataTable
         Try
-            '1. Get the data from the database query
+            'Get the data from the database query
             dt_states = dbase.retriveDataToDataGrid("select `st`, UPPER(`state`) as `state_name` from `states` ORDER BY `state`")
             With ListBox1
                 ' Display and value members are set before DataSource so the list binds with them
@@ -45,7 +45,7 @@ Public Class Form1
     Private Sub fillin_cities(ByVal s As String)
         Dim dt_cities As New DataTable
         Try
-            '1. Get the data from the database query
+            'Get the data from the database query
             dt_cities = dbase.retriveDataToDataGrid("select DISTINCT UPPER(`church_city`) as `city` from `clist` where `church_state`='" + sql_escape(ListBox1.SelectedValue.ToString) + "'  ORDER BY `church_city`")
             With Me.ListBox2
                 .DisplayMember = "city"
@@ -62,7 +62,7 @@ Public Class Form1
     Private Sub fillin_zipcodes(ByVal c As String, ByVal s As String)
         Dim dt_zips As New DataTable
         Try
-            '1. Get the data from the database query
+            'Get the data from the database query
             dt_zips = dbase.retriveDataToDataGrid("select DISTINCT SUBSTRING(`church_zip`,1,5) AS `zip_code` from `clist` where `church_state`='" + sql_escape(s) + "' AND `church_city`='" + sql_escape(c) + "' ORDER BY `church_zip`")
             With Me.ListBox3
                 .DisplayMember = "zip_code"
@@ -79,7 +79,7 @@ Public Class Form1
     Private Sub fillin_areacodes(ByVal s As String, ByVal c As String)
         Dim dt_areacodes As New DataTable
         Try
-            '1. Get the data from the database query
+            'Get the data from the database query
             dt_areacodes = dbase.retriveDataToDataGrid("select DISTINCT SUBSTRING(`church_phone1`,1,3) as `areacode` from `clist` where `church_state`='" + sql_escape(s) + "' AND `church_city`='" + sql_escape(c) + "' AND LENGTH(`church_phone1`)>= 10  ORDER BY `church_phone1`")
             With Me.ListBox4
                 .DisplayMember = "areacode"
@@ -96,7 +96,7 @@ Public Class Form1
     Private Sub fillin_churchnames(ByVal s As String, ByVal c As String, ByVal z As String)
         Dim dt_names As New DataTable
         Try
-            '1. Get the data from the database query
+            'Get the data from the database query
             dt_names = dbase.retriveDataToDataGrid("select `church_name`  from `clist` where `church_state`='" + sql_escape(s) + "' AND `church_city`='" + sql_escape(c) + "' AND SUBSTRING(`church_zip`,1,5)='" + sql_escape(z) + "' ORDER BY `church_name`" + restrict)
             With ListBox5
                 .DisplayMember = "church_name"
@@ -113,7 +113,7 @@ Public Class Form1
     Private Sub fillin_churchnames_area(ByVal arc As String)
         Dim dt_names As New DataTable
         Try
-            '1. Get the data from the database query
+            'Get the data from the database query
             dt_names = dbase.retriveDataToDataGrid("select `church_name`  from `clist` where SUBSTRING(`church_phone1`,1,3)='" + sql_escape(arc) + "' ORDER BY `church_name`" + restrict)
             With ListBox5
                 .DisplayMember = "church_name"
@@ -170,7 +170,7 @@ Public Class Form1
         ' exception is caught before that line.
         Cursor.Current = Cursors.WaitCursor
         Try
-            '1. Get the data from the database query
+            'Get the data from the database query
             dt_data = dbase.retriveDataToDataGrid(q)
             DataGridView1.DataSource = dt_data
             Call format_view()

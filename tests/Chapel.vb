@@ -82,7 +82,7 @@ Friend Module Chapel
 
 End Module
 
-'Answers the modal windows that a job opens: each tick it keeps what the topmost window other
+'Answers the modal windows that a test opens: each tick it keeps what the topmost window other
 'than Form1 says, and hands that window to the test's act
 Friend Class Watcher
     Implements IDisposable

@@ -1,7 +1,7 @@
 Imports System.IO
 Imports sanctuary
 
-'Jobs 8 to 11: the grid of Springfield, IL, written below the save dialog and read back
+'The grid of Springfield, IL, written below the save dialog and read back
 Public Class ExportTests
 
     Private ReadOnly file As String = Path.Combine(Path.GetTempPath(), "chapel-export-test")

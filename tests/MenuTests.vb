@@ -1,6 +1,6 @@
 Imports sanctuary
 
-'Jobs 12 to 15: the File menu
+'The File menu
 Public Class MenuTests
 
     'The activation window, from the menu and from the picture, refuses keys; the limit stays

@@ -1,6 +1,6 @@
 Imports sanctuary
 
-'Jobs 1 to 7: start, then state, city, zip code, area code, church name and the grid row
+'Start, then state, city, zip code, area code, church name and the grid row
 Public Class SearchTests
 
     <Fact>
